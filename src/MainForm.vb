@@ -69,9 +69,9 @@ Public Class MainForm
     Private Sub ReceiveStartupItems(sender As Object, e As EventArgs) Handles Me.Load
         AppLogic.PrepareForm(Me)
         ' A second instance closes immediately without reading the basket file or its command
-        ' line.
+        ' line. End, because under Mono a Close in Load leaves the message loop running.
         If AppLogic.IsAlreadyRunning() Then
-            Close()
+            End
         Else
             AppLogic.StartSession(False, StringTable.EmptyString)
             AppLogic.RegisterPanels(Me, False, dropPanel, New Panel() {dropPanel, settingsPanel, deletingPanel, donePanel, tutorialPanel}, New TabControl() {mainTabControl2}, New ListView() {})
