@@ -27,7 +27,7 @@ Namespace B
 
             Public Shared ReadOnly Property ProgramFolder As String
                 Get
-                    Return Application.StartupPath + Path.DirectorySeparatorChar
+                    Return AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) + Path.DirectorySeparatorChar
                 End Get
             End Property
 
@@ -51,15 +51,16 @@ Namespace B
 
         ''' <summary>
         ''' Another process of this program runs. Under Mono another program shows as the runtime
-        ''' itself, so there its command line is read for this program's exe.
+        ''' that runs it, so there the runtime's processes are searched for this program's exe in
+        ''' their command line.
         ''' </summary>
         Public Shared Function IsAlreadyRunning() As Boolean
             Dim current As Process = Process.GetCurrentProcess()
             If Process.GetProcessesByName(current.ProcessName).Any(Function(other) other.Id <> current.Id) Then Return True
             Dim exeName As String = Path.GetFileName(Application.ExecutablePath)
-            For Each other As Process In Process.GetProcesses()
+            For Each other As Process In Process.GetProcessesByName(Path.GetFileNameWithoutExtension(current.MainModule.FileName))
                 Try
-                    If other.Id <> current.Id AndAlso File.ReadAllText("/proc/" & other.Id & "/cmdline").Split(ChrW(0)).Any(Function(arg) arg.EndsWith(exeName)) Then Return True
+                    If other.Id <> current.Id AndAlso File.ReadAllText("/proc/" & other.Id & "/cmdline").Split(ChrW(0)).Any(Function(arg) Path.GetFileName(arg) = exeName) Then Return True
                 Catch ex As Exception
                 End Try
             Next
@@ -324,9 +325,17 @@ Namespace B
             Return AppInfo.HelpSite + page
         End Function
 
+        ''' <summary>
+        ''' Opens the address in the browser. Mono does not hand an address to the desktop's
+        ''' opener itself, so on Unix xdg-open is started with it.
+        ''' </summary>
         Public Shared Sub OpenUrl(ByVal url As String)
             Try
-                Process.Start(url)
+                If Environment.OSVersion.Platform = PlatformID.Unix Then
+                    Process.Start("xdg-open", """" + url + """")
+                Else
+                    Process.Start(url)
+                End If
             Catch ex As Exception
                 LogError("OpenUrl")
             End Try
