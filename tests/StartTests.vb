@@ -7,7 +7,7 @@ Public Class StartTests
         Assert.True(first.tutorialPanel.Visible)
         Assert.False(first.dropPanel.Visible)
         Assert.Equal("Drag files and folders onto the window, or add them with Add files and Add folder.", first.descriptionLabel.Text)
-        Assert.Equal(16, first.Icon.Width)
+        Assert.Equal(Color.White.ToArgb(), first.Icon.ToBitmap().GetPixel(8, 8).ToArgb())
         first.Close()
 
         Dim second As MainForm = OpenForm(tutorialSeen:=False)
