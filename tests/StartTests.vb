@@ -32,6 +32,7 @@ Public Class StartTests
             Threading.Thread.Sleep(2000)
             Dim second As Process = Process.Start("mono", """" + exe + """")
             Assert.True(second.WaitForExit(15000))
+            Assert.Equal(0, second.ExitCode)
             Assert.False(first.HasExited)
         Finally
             first.Kill()
