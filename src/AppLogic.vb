@@ -209,7 +209,11 @@ Namespace B
             For Each control As Control In parent.Controls
                 control.BackColor = backColour
                 control.ForeColor = foreColour
-                If TypeOf control Is LinkLabel Then DirectCast(control, LinkLabel).LinkColor = accentColour
+                If TypeOf control Is LinkLabel Then
+                    DirectCast(control, LinkLabel).LinkColor = accentColour
+                    ' Mono draws and hit-tests a LinkLabel's text only where it is aligned top-left.
+                    If Environment.OSVersion.Platform = PlatformID.Unix Then DirectCast(control, LinkLabel).TextAlign = ContentAlignment.TopLeft
+                End If
                 StyleControls(control)
             Next
         End Sub

@@ -61,8 +61,14 @@ Public MustInherit Class FormTest
         control.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {e})
     End Sub
 
+    ''' <summary>
+    ''' Presses and releases the mouse at the start of the link's text, so only a link whose text
+    ''' can be hit is clicked.
+    ''' </summary>
     Protected Shared Sub ClickLink(ByVal link As LinkLabel)
-        Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
+        Dim textStart As New MouseEventArgs(MouseButtons.Left, 1, 3, link.Font.Height \ 2, 0)
+        Raise(link, "OnMouseDown", textStart)
+        Raise(link, "OnMouseUp", textStart)
     End Sub
 
     Protected Shared Function DropEvent(ByVal ParamArray paths() As String) As DragEventArgs
