@@ -213,6 +213,9 @@ Namespace B
                     DirectCast(control, LinkLabel).LinkColor = accentColour
                     ' Mono draws and hit-tests a LinkLabel's text only where it is aligned top-left.
                     If Environment.OSVersion.Platform = PlatformID.Unix Then DirectCast(control, LinkLabel).TextAlign = ContentAlignment.TopLeft
+                ElseIf TypeOf control Is CheckedListBox AndAlso Environment.OSVersion.Platform = PlatformID.Unix Then
+                    ' Mono does not redraw the box of an item added ticked to a list already shown.
+                    AddHandler DirectCast(control, CheckedListBox).ItemCheck, Sub(sender As Object, e As ItemCheckEventArgs) DirectCast(sender, Control).Invalidate()
                 End If
                 StyleControls(control)
             Next
