@@ -340,12 +340,12 @@ Public Class MainForm
 
     ''' <summary>
     ''' Returns an empty string when the folder can be renamed away and back. Otherwise it returns
-    ''' the exception message. The temporary name is the path plus the separator and 3 random
-    ''' characters.
+    ''' the exception message. The temporary name is the path, without a trailing separator, plus
+    ''' the separator and 3 random characters.
     ''' </summary>
     Private Function putInIdle(ByVal dirPath As String) As String
         Try
-            Dim renamed As String = dirPath + StringTable.Underscore + Ztmp(3)
+            Dim renamed As String = dirPath.TrimEnd(Path.DirectorySeparatorChar, Path.AltDirectorySeparatorChar) + StringTable.Underscore + Ztmp(3)
             Rename(dirPath, renamed)
             Rename(renamed, dirPath)
             putInIdle = StringTable.EmptyString
@@ -560,7 +560,7 @@ Public Class MainForm
                 End Try
                 ' The loop polls every 50 ms and pumps messages so the Stop button stays
                 ' clickable. When stopped, the helper is killed and given up to 5 seconds to exit.
-                Do Until eraserAppProc.HasExited
+                Do Until eraserAppProc Is Nothing OrElse eraserAppProc.HasExited
                     If shutUpEraser = True Then
                         Try
                             eraserAppProc.Kill()
@@ -581,7 +581,7 @@ Public Class MainForm
         Next
 
         eraserBusy = False
-        If Not eraserAppProc.HasExited Then
+        If eraserAppProc IsNot Nothing AndAlso Not eraserAppProc.HasExited Then
             Try
                 eraserAppProc.Kill()
                 eraserAppProc.WaitForExit(5000)

@@ -5,8 +5,9 @@ Public Class ListTests
     Public Sub DroppedFilesAndFoldersAreListedTickedOnceWithTheStatusText()
         Dim file As String = MakeFile("a.txt")
         Dim folder As String = Path.GetDirectoryName(MakeFile("folder/b.txt"))
+        Dim slashed As String = Path.GetDirectoryName(MakeFile("other/c.txt")) + Path.DirectorySeparatorChar
         Dim form As MainForm = OpenForm()
-        Dim drop As DragEventArgs = DropEvent(file, folder, file, "ab", Path.Combine(Work, "missing.txt"))
+        Dim drop As DragEventArgs = DropEvent(file, folder, file, "ab", Path.Combine(Work, "missing.txt"), slashed)
 
         Raise(form.dropPanel, "OnDragEnter", drop)
         Assert.Equal(DragDropEffects.All, drop.Effect)
@@ -17,8 +18,8 @@ Public Class ListTests
         Raise(form.dropPanel, "OnDragDrop", DropEvent(folder))
         Assert.Equal(AppLogic.Translate(StringTable.Code2000), form.dropStatusLabel.Text)
 
-        Assert.Equal({file, folder}, Listed(form))
-        Assert.Equal(2, form.fileList.Items.Count)
+        Assert.Equal({file, folder, slashed}, Listed(form))
+        Assert.Equal(3, form.fileList.Items.Count)
         Assert.True(form.fileList.Visible)
     End Sub
 

@@ -11,6 +11,8 @@ Public Class ShredTests
         Dim folder As String = Path.GetDirectoryName(MakeFile("folder/one.txt"))
         MakeFile("folder/sub/two.txt")
         Dim singleFile As String = MakeFile("singleFile.txt")
+        Dim outside As String = MakeFile("outside/kept.txt")
+        Process.Start("ln", "-s """ + Path.GetDirectoryName(outside) + """ """ + outside + """ """ + folder + """").WaitForExit()
         Dim form As MainForm = OpenForm()
         Raise(form.dropPanel, "OnDragDrop", DropEvent(folder, singleFile))
         form.levelTrackBar.Value = 3
@@ -20,6 +22,7 @@ Public Class ShredTests
 
         Assert.False(Directory.Exists(folder))
         Assert.False(File.Exists(singleFile))
+        Assert.Equal("secret", File.ReadAllText(outside))
         Assert.True(form.donePanel.Visible)
         Assert.Equal(AppLogic.Translate(StringTable.Code2007), form.resultLabel.Text)
         Assert.Equal("3 " + AppLogic.Translate(StringTable.Code2013), form.threadCountLabel2.Text)
@@ -52,6 +55,16 @@ Public Class ShredTests
         Assert.True(File.Exists(big))
         Assert.True(File.Exists(nextFile))
         Assert.Equal(AppLogic.Translate(StringTable.Code2008) + StringTable.DoubleNewline + big + StringTable.CrLf + nextFile + StringTable.CrLf, form.resultLabel.Text)
+        Assert.False(File.Exists(helper))
+
+        form.backToStartButton.PerformClick()
+        Dim untouched As String = MakeFile("untouched.txt")
+        Raise(form.dropPanel, "OnDragDrop", DropEvent(untouched))
+        AddHandler form.subheadingLabel.TextChanged, Sub(sender As Object, e As EventArgs) form.cancelButton.PerformClick()
+        form.startButton.PerformClick()
+
+        Assert.True(File.Exists(untouched))
+        Assert.Equal(AppLogic.Translate(StringTable.Code2008) + StringTable.DoubleNewline + untouched + StringTable.CrLf, form.resultLabel.Text)
         Assert.False(File.Exists(helper))
     End Sub
 
