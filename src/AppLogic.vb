@@ -138,7 +138,7 @@ Namespace B
         ''' borderless window be dragged by its panels.
         ''' </summary>
         Public Shared Sub PrepareForm(ByVal form As Form)
-            form.Icon = Resources2.Icon
+            form.Icon = My.Resources.Icon
             Dim top As Integer = ReadNumberSetting(form.Name, "Top", Integer.MinValue)
             If top <> Integer.MinValue Then
                 form.StartPosition = FormStartPosition.Manual
@@ -168,7 +168,7 @@ Namespace B
         ''' The text of the resource named code, or code itself where there is none.
         ''' </summary>
         Public Shared Function Translate(ByVal code As String) As String
-            Return If(Resources2.ResourceManager.GetString(code, Resources2.Culture), code)
+            Return If(My.Resources.ResourceManager.GetString(code, My.Resources.Culture), code)
         End Function
 
         ''' <summary>

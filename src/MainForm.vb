@@ -201,7 +201,7 @@ Public Class MainForm
                 Try
                     Dim SW As StreamWriter
                     Dim OutPutStream As String
-                    SW = VbFileSystem.FileSystem.OpenTextFileWriter(AppLogic.Paths.DataFolder + StringTable.BasketFile, False)
+                    SW = My.Computer.FileSystem.OpenTextFileWriter(AppLogic.Paths.DataFolder + StringTable.BasketFile, False)
                     For Each item In fileList.Items
                         SW.WriteLine(item)
                     Next

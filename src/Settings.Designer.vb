@@ -2,6 +2,8 @@ Option Strict On
 Option Explicit On
 
 
+Namespace My
+
 <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "11.0.0.0"),  _
  Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
 Partial Friend NotInheritable Class MySettings
@@ -17,7 +19,7 @@ Private Shared addedHandlerLockObject As New Object
 <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
 Private Shared Sub AutoSaveSettings(ByVal sender As Global.System.Object, ByVal e As Global.System.EventArgs)
     If My.Application.SaveMySettingsOnExit Then
-        SettingsAccessor.Settings.Save()
+        My.Settings.Save()
     End If
 End Sub
 #End Region
@@ -40,7 +42,7 @@ End Class
 
 <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
  Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-Friend Module SettingsAccessor
+Friend Module MySettingsProperty
     
     <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
     Friend ReadOnly Property Settings() As MySettings
@@ -49,3 +51,5 @@ Friend Module SettingsAccessor
         End Get
     End Property
 End Module
+
+End Namespace

@@ -2,13 +2,15 @@ Option Strict On
 Option Explicit On
 
 
+Namespace My.Resources
+
 '''<summary>
 '''  A strongly-typed resource class, for looking up localized strings, etc.
 '''</summary>
 <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"),  _
  Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
  Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
-Friend Module Resources2
+Friend Module Resources
     
     Private resourceMan As Global.System.Resources.ResourceManager
     
@@ -21,7 +23,7 @@ Friend Module Resources2
     Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
         Get
             If Object.ReferenceEquals(resourceMan, Nothing) Then
-                Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("SecureDelete.Resources", GetType(Resources2).Assembly)
+                Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("SecureDelete.Resources", GetType(Resources).Assembly)
                 resourceMan = temp
             End If
             Return resourceMan
@@ -49,3 +51,5 @@ Friend Module Resources2
         End Get
     End Property
 End Module
+
+End Namespace
