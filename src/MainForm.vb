@@ -34,7 +34,7 @@ Public Class MainForm
     ''' <summary>
     ''' Every move of the window saves its position, so the last location survives a restart.
     ''' </summary>
-    Private Sub DeformedForm(sender As Object, e As EventArgs) Handles Me.Move
+    Private Sub MainForm_Move(sender As Object, e As EventArgs) Handles Me.Move
         AppLogic.SaveFormLocation(Me)
 
     End Sub
@@ -42,7 +42,7 @@ Public Class MainForm
     ''' Closing is refused while a shred run is in progress, because theBOMBING still owns
     ''' eraserAppProc and the decrypted helper file.
     ''' </summary>
-    Private Sub onDF(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If eraserBusy = True Then
             MsgBox(AppLogic.Translate(StringTable.Code2015), MsgBoxStyle.Exclamation, AppInfo.Title)
             e.Cancel = True
@@ -107,7 +107,7 @@ Public Class MainForm
         End If
     End Sub
 
-    Private Sub DeformedFrom(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub MainForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         AppLogic.LoadTheme()
         AppLogic.ApplyStyle(Me)
 
@@ -283,7 +283,7 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub DragsoverZoneFiles(ByVal sender As Object, ByVal e As DragEventArgs) Handles dropPanel.DragDrop
+    Private Sub dropPanel_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles dropPanel.DragDrop
         Dim bust As String = StringTable.EmptyString
         Try
             ' GetData returns Nothing for drops that are not files. The loop then throws into the
@@ -301,7 +301,7 @@ Public Class MainForm
         dropStatusLabel.Text = AppLogic.Translate(StringTable.Code2000)
     End Sub
 
-    Private Sub DragsoverZoneOver(ByVal sender As Object, ByVal e As DragEventArgs) Handles dropPanel.DragEnter
+    Private Sub dropPanel_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles dropPanel.DragEnter
         Try
             If e.Data.GetDataPresent(DataFormats.FileDrop) Then
                 ' The effect is set only for file drops. Any other drag keeps
@@ -315,7 +315,7 @@ Public Class MainForm
         dropStatusLabel.Text = AppLogic.Translate(StringTable.Code2001)
     End Sub
 
-    Private Sub DragsoverZoneExit(ByVal sender As Object, ByVal e As EventArgs) Handles dropPanel.DragLeave
+    Private Sub dropPanel_DragLeave(ByVal sender As Object, ByVal e As EventArgs) Handles dropPanel.DragLeave
         dropStatusLabel.Text = AppLogic.Translate(StringTable.Code2002)
     End Sub
 
@@ -370,7 +370,7 @@ Public Class MainForm
         Return theString
     End Function
 
-    Private Sub OpenExploreralso(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles browseFolderLink.LinkClicked
+    Private Sub browseFolderLink_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles browseFolderLink.LinkClicked
         Try
             Dim takefolder As New FolderBrowserDialog()
             takefolder.RootFolder = Environment.SpecialFolder.DesktopDirectory
@@ -386,7 +386,7 @@ Public Class MainForm
         End Try
     End Sub
 
-    Private Sub OPENOPEN(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles browseFilesLink.LinkClicked
+    Private Sub browseFilesLink_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles browseFilesLink.LinkClicked
         Try
             Dim openfile As New OpenFileDialog()
             openfile.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
@@ -410,7 +410,7 @@ Public Class MainForm
         End Try
     End Sub
 
-    Private Sub GoBye_Bye(sender As Object, e As EventArgs) Handles startButton.Click
+    Private Sub startButton_Click(sender As Object, e As EventArgs) Handles startButton.Click
         Dim Everything As String = StringTable.EmptyString
         Try
             For Each itemito In fileList.CheckedItems
@@ -460,12 +460,12 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub Settings(ByVal sender As Object, ByVal e As EventArgs) Handles settingsNavButton.Click
+    Private Sub settingsNavButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles settingsNavButton.Click
         AppLogic.ResetTransition()
         AppLogic.ShowPanel(settingsPanel, Me)
     End Sub
 
-    Private Sub SettingsAppliedSetact(sender As Object, e As EventArgs) Handles saveSettingsButton.Click
+    Private Sub saveSettingsButton_Click(sender As Object, e As EventArgs) Handles saveSettingsButton.Click
         If startupCheckBox.Checked = True Then
             toggleWindowsStartup(True)
         Else
@@ -476,11 +476,11 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub OverwriteRuns(sender As Object, e As EventArgs) Handles levelTrackBar.Scroll
+    Private Sub levelTrackBar_Scroll(sender As Object, e As EventArgs) Handles levelTrackBar.Scroll
         trackValueLabel.Text = CStr(levelTrackBar.Value)
     End Sub
 
-    Private Sub Popitup(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles tutorialLink.LinkClicked
+    Private Sub tutorialLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles tutorialLink.LinkClicked
         AppLogic.ResetTransition()
         AppLogic.ShowPanel(tutorialPanel, Me)
     End Sub
@@ -523,7 +523,7 @@ Public Class MainForm
         Catch ma As Exception
             AppLogic.LogError(StringTable.DpCX0Code)
         End Try
-        ' While this flag is set, onDF cancels any attempt to close the form.
+        ' While this flag is set, MainForm_FormClosing cancels any attempt to close the form.
         eraserBusy = True
         Dim emjFail As String = StringTable.EmptyString
         For Each s In arrayIt
@@ -641,20 +641,20 @@ Public Class MainForm
         End Try
     End Sub
 
-    Private Sub allDoneQuit(sender As Object, e As EventArgs) Handles exitButton.Click
+    Private Sub exitButton_Click(sender As Object, e As EventArgs) Handles exitButton.Click
         End
     End Sub
 
-    Private Sub haveAnnouncerTurnOff(sender As Object, e As EventArgs) Handles backToStartButton.Click
+    Private Sub backToStartButton_Click(sender As Object, e As EventArgs) Handles backToStartButton.Click
         AppLogic.ResetTransition()
         AppLogic.ShowPanel(dropPanel, Me)
     End Sub
 
-    Private Sub StopeFile(sender As Object, e As EventArgs) Handles cancelButton.Click
+    Private Sub cancelButton_Click(sender As Object, e As EventArgs) Handles cancelButton.Click
         shutUpEraser = True
     End Sub
 
-    Private Sub ModKisekiLinkLabelG(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles openHelpLink.LinkClicked
+    Private Sub openHelpLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles openHelpLink.LinkClicked
         AppLogic.OpenUrl(AppLogic.BuildLink(StringTable.PrevRestKey, StringTable.EmptyString))
     End Sub
 
@@ -780,7 +780,7 @@ Public Class MainForm
     End Function
 
 
-    Private Sub raisedBar(sender As Object, e As EventArgs) Handles previousStepButton.Click
+    Private Sub previousStepButton_Click(sender As Object, e As EventArgs) Handles previousStepButton.Click
         ' Tutorial steps run from 1 to 5. Going back from step 1 stays on 1 and beeps.
         whileCeremonyLevel -= 1
         If whileCeremonyLevel < 1 Then
@@ -790,7 +790,7 @@ Public Class MainForm
         autoupdateTrackingVars()
     End Sub
 
-    Private Sub tShinx(sender As Object, e As EventArgs) Handles nextStepButton2.Click
+    Private Sub nextStepButton2_Click(sender As Object, e As EventArgs) Handles nextStepButton2.Click
         whileCeremonyLevel += 1
         ' Advancing past step 5 wraps back to step 1 and returns to the drop panel without
         ' redrawing the tutorial.
