@@ -39,7 +39,7 @@ Public Class MainForm
 
     End Sub
     ''' <summary>
-    ''' Closing is refused while a shred run is in progress, because theBOMBING still owns
+    ''' Closing is refused while a shred run is in progress, because shredCheckedItems still owns
     ''' eraserAppProc and the decrypted helper file.
     ''' </summary>
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -49,7 +49,7 @@ Public Class MainForm
             Exit Sub
         End If
         AppLogic.reallowedArrowInAnnouncer = 0
-        ' The Catch also covers eraserAppProc being Nothing, since theBOMBING clears it after
+        ' The Catch also covers eraserAppProc being Nothing, since shredCheckedItems clears it after
         ' every run.
         Try
             If Not eraserAppProc.HasExited Then
@@ -75,7 +75,7 @@ Public Class MainForm
         Else
             AppLogic.StartSession(False, StringTable.EmptyString)
             AppLogic.RegisterPanels(Me, False, dropPanel, New Panel() {dropPanel, settingsPanel, deletingPanel, donePanel, tutorialPanel}, New TabControl() {mainTabControl2}, New ListView() {})
-            ' The basket file is the hand-off written by converdeleteListToString just before a
+            ' The basket file is the hand-off written by addItemsToList just before a
             ' relaunch. It is read before the command-line arguments, so those items are listed
             ' first. It is deleted afterwards so it is only picked up once.
             If AppLogic.FileExists(AppLogic.Paths.DataFolder + StringTable.BasketFile) Then
@@ -91,7 +91,7 @@ Public Class MainForm
                 Catch ex As Exception
                     AppLogic.LogError(StringTable.SwitchBasketCode)
                 End Try
-                converdeleteListToString(basketContent)
+                addItemsToList(basketContent)
                 AppLogic.DeleteFile(AppLogic.Paths.DataFolder + StringTable.BasketFile)
             End If
             Dim commandArgs() As String = Environment.GetCommandLineArgs()
@@ -102,7 +102,7 @@ Public Class MainForm
                 For argIndex As Integer = 1 To commandArgs.Count - 1
                     argumentList = argumentList + commandArgs(argIndex) + StringTable.PipeSeparator
                 Next
-                converdeleteListToString(argumentList)
+                addItemsToList(argumentList)
             End If
         End If
     End Sub
@@ -136,9 +136,9 @@ Public Class MainForm
     Private Sub applySavedSettings()
         trackValueLabel.Text = AppLogic.ReadSetting(StringTable.PassesKey)
         If AppLogic.ReadSetting(StringTable.Add2SendToKey) = StringTable.OneValue Then
-            toggleWindowsStartup(True)
+            toggleSendToShortcut(True)
         Else
-            toggleWindowsStartup(False)
+            toggleSendToShortcut(False)
         End If
 
         ' The decrypted helper goes to this path. Any copy left from an earlier run is removed
@@ -147,7 +147,7 @@ Public Class MainForm
         reportFN = AppLogic.Paths.ProgramFolder + StringTable.TemplateBinFile
         AppLogic.DeleteFile(eraserListSaveFn)
 
-        autoupdateTrackingVars()
+        showTutorialStep()
         AppLogic.SetupNewsLink(newsLink)
 
         Dim newscache As Integer = AppLogic.ReadNumberSetting(StringTable.EmptyString, StringTable.TutorialName, 0)
@@ -167,12 +167,12 @@ Public Class MainForm
     ''' Both branches build the same shortcut path in the user's SendTo folder, so turning the
     ''' option off removes exactly the shortcut that turning it on created.
     ''' </summary>
-    Private Sub toggleWindowsStartup(ByVal Makeitrun As Boolean)
-        Dim deskLnkA As String = StringTable.DeleteSecurelyWithPrefix + AppInfo.Title
-        If Makeitrun Then
-            AppLogic.CreateShortcut(AppLogic.Paths.RoamingFolder + StringTable.SendToFolderPath + deskLnkA + StringTable.ShortcutExtension, Application.StartupPath, Application.ExecutablePath, StringTable.FirstArgumentVariable)
+    Private Sub toggleSendToShortcut(ByVal create As Boolean)
+        Dim shortcutName As String = StringTable.DeleteSecurelyWithPrefix + AppInfo.Title
+        If create Then
+            AppLogic.CreateShortcut(AppLogic.Paths.RoamingFolder + StringTable.SendToFolderPath + shortcutName + StringTable.ShortcutExtension, Application.StartupPath, Application.ExecutablePath, StringTable.FirstArgumentVariable)
         Else
-            AppLogic.DeleteFile(AppLogic.Paths.RoamingFolder + StringTable.SendToFolderPath + deskLnkA + StringTable.ShortcutExtension)
+            AppLogic.DeleteFile(AppLogic.Paths.RoamingFolder + StringTable.SendToFolderPath + shortcutName + StringTable.ShortcutExtension)
         End If
     End Sub
 
@@ -182,8 +182,8 @@ Public Class MainForm
     ''' trailing separator leaves an empty last entry, which addStringRecievedToList ignores because
     ''' it is shorter than 4 characters.
     ''' </summary>
-    Private Sub converdeleteListToString(ByVal passingstring As String)
-        Dim writable() As String = passingstring.Split("|")
+    Private Sub addItemsToList(ByVal joinedPaths As String)
+        Dim writable() As String = joinedPaths.Split("|")
         ' dumpError collects the paths that could not be locked or renamed in this batch, joined
         ' the same way as the input.
         dumpError = StringTable.EmptyString
@@ -255,8 +255,8 @@ Public Class MainForm
         ' A file is listed only if it can be opened exclusively right now. Otherwise the exception
         ' text marks it as failed.
         If AppLogic.FileExists(stringRecieved) Then
-            Dim valid As String = givePlausiblyLockedFile(stringRecieved)
-            If valid.Length > 0 Then
+            Dim lockError As String = fileLockError(stringRecieved)
+            If lockError.Length > 0 Then
                 dumpError = dumpError & stringRecieved & StringTable.PipeSeparator
                 Exit Sub
             End If
@@ -264,8 +264,8 @@ Public Class MainForm
         ' A folder is tested by renaming it and renaming it back. If either rename fails, the
         ' folder is recorded as failed.
         If AppLogic.FolderExists(stringRecieved) Then
-            Dim valid As String = putInIdle(stringRecieved)
-            If valid.Length > 0 Then
+            Dim renameError As String = folderRenameError(stringRecieved)
+            If renameError.Length > 0 Then
                 dumpError = dumpError & stringRecieved & StringTable.PipeSeparator
                 Exit Sub
             End If
@@ -297,7 +297,7 @@ Public Class MainForm
         Catch ex As Exception
             AppLogic.LogError(StringTable.DragDropPanelOneACode)
         End Try
-        converdeleteListToString(bust)
+        addItemsToList(bust)
         dropStatusLabel.Text = AppLogic.Translate(StringTable.Code2000)
     End Sub
 
@@ -324,7 +324,7 @@ Public Class MainForm
     ''' Otherwise it returns the exception message, for example when another process holds the file
     ''' open.
     ''' </summary>
-    Private Function givePlausiblyLockedFile(FilePath As String) As String
+    Private Function fileLockError(FilePath As String) As String
         Dim fs As FileStream = Nothing
         Try
             Dim f As New FileInfo(FilePath)
@@ -332,9 +332,9 @@ Public Class MainForm
             fs.Close()
             fs.Dispose()
             Application.DoEvents()
-            givePlausiblyLockedFile = StringTable.EmptyString
+            fileLockError = StringTable.EmptyString
         Catch ex As Exception
-            givePlausiblyLockedFile = ex.Message
+            fileLockError = ex.Message
         End Try
     End Function
 
@@ -343,25 +343,25 @@ Public Class MainForm
     ''' the exception message. The temporary name is the path, without a trailing separator, plus
     ''' the separator and 3 random characters.
     ''' </summary>
-    Private Function putInIdle(ByVal dirPath As String) As String
+    Private Function folderRenameError(ByVal dirPath As String) As String
         Try
-            Dim renamed As String = dirPath.TrimEnd(Path.DirectorySeparatorChar, Path.AltDirectorySeparatorChar) + StringTable.Underscore + Ztmp(3)
+            Dim renamed As String = dirPath.TrimEnd(Path.DirectorySeparatorChar, Path.AltDirectorySeparatorChar) + StringTable.Underscore + randomString(3)
             Rename(dirPath, renamed)
             Rename(renamed, dirPath)
-            putInIdle = StringTable.EmptyString
+            folderRenameError = StringTable.EmptyString
         Catch ex As Exception
-            putInIdle = ex.Message
+            folderRenameError = ex.Message
         End Try
     End Function
 
-    Private Function Ztmp(ByVal inside As Integer) As String
+    Private Function randomString(ByVal length As Integer) As String
         Dim randomLetters As String = StringTable.AlphanumericCharset
-        Dim RandomNumberGenerator As New System.Random
+        Dim generator As New System.Random
         Dim iterationIndex As Integer
         Dim theString As String = StringTable.EmptyString
         Try
-            For iterationIndex = 1 To inside
-                Dim selectedNumber As Integer = RandomNumberGenerator.Next(0, 35)
+            For iterationIndex = 1 To length
+                Dim selectedNumber As Integer = generator.Next(0, 35)
                 theString &= randomLetters.Substring(selectedNumber, 1)
             Next
         Catch ex As Exception
@@ -377,7 +377,7 @@ Public Class MainForm
             takefolder.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
             takefolder.Description = AppLogic.Translate(StringTable.Code2005)
             If takefolder.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                converdeleteListToString(takefolder.SelectedPath + StringTable.PipeSeparator)
+                addItemsToList(takefolder.SelectedPath + StringTable.PipeSeparator)
             End If
 
         Catch ex As Exception
@@ -402,7 +402,7 @@ Public Class MainForm
                     textbox_text = textbox_text & ITEM & StringTable.PipeSeparator
                 Next
 
-                converdeleteListToString(textbox_text)
+                addItemsToList(textbox_text)
             End If
 
         Catch ex As Exception
@@ -456,7 +456,7 @@ Public Class MainForm
         modeSummaryLabel.Text = modeValueLabel.Text
         AppLogic.ResetTransition()
         AppLogic.ShowPanel(deletingPanel, Me)
-        theBOMBING()
+        shredCheckedItems()
 
     End Sub
 
@@ -467,9 +467,9 @@ Public Class MainForm
 
     Private Sub saveSettingsButton_Click(sender As Object, e As EventArgs) Handles saveSettingsButton.Click
         If startupCheckBox.Checked = True Then
-            toggleWindowsStartup(True)
+            toggleSendToShortcut(True)
         Else
-            toggleWindowsStartup(False)
+            toggleSendToShortcut(False)
         End If
         AppLogic.ResetTransition()
         AppLogic.ShowPanel(dropPanel, Me)
@@ -485,7 +485,7 @@ Public Class MainForm
         AppLogic.ShowPanel(tutorialPanel, Me)
     End Sub
 
-    Private Sub theBOMBING()
+    Private Sub shredCheckedItems()
         shutUpEraser = False
         If AppLogic.FileExists(reportFN) = False Then
             AppLogic.LogError(StringTable.ContinueSetupStreamOneCode)
@@ -547,7 +547,7 @@ Public Class MainForm
                     eraserAppProc = Process.Start(definitivePSI)
                     ' Output lines arrive on a background thread. The handler only appends to a
                     ' string and does not touch any control.
-                    AddHandler eraserAppProc.OutputDataReceived, AddressOf ReadCeremonyFrom
+                    AddHandler eraserAppProc.OutputDataReceived, AddressOf readEraserOutput
                     eraserAppProc.PriorityBoostEnabled = True
                     eraserAppProc.PriorityClass = ProcessPriorityClass.RealTime
                     eraserAppProc.BeginOutputReadLine()
@@ -633,7 +633,7 @@ Public Class MainForm
     End Sub
 
 
-    Private Sub ReadCeremonyFrom(ByVal sendingProcess As Object, ByVal outLine As System.Diagnostics.DataReceivedEventArgs)
+    Private Sub readEraserOutput(ByVal sendingProcess As Object, ByVal outLine As System.Diagnostics.DataReceivedEventArgs)
         Try
             currentlyShredding = currentlyShredding & outLine.Data & StringTable.CrLf
         Catch ex As Exception
@@ -662,7 +662,7 @@ Public Class MainForm
     ''' Each character becomes one byte through Asc. The key is the first 32 bytes of the 64-byte
     ''' SHA-512 digest of those bytes.
     ''' </summary>
-    Private Function Encrypt256(ByVal password As String) As Byte()
+    Private Function CreateAesKey(ByVal password As String) As Byte()
         Dim bits(31) As Byte
         Try
             Dim keyChars() As Char = password.ToCharArray()
@@ -686,7 +686,7 @@ Public Class MainForm
     ''' The IV is bytes 32 to 47 of the same SHA-512 digest, so it never overlaps the key bytes 0 to
     ''' 31. Bytes 48 to 63 are unused.
     ''' </summary>
-    Private Function Encrypt128(ByVal password As String) As Byte()
+    Private Function CreateAesIv(ByVal password As String) As Byte()
         Dim bits(15) As Byte
         Try
             Dim keyChars() As Char = password.ToCharArray()
@@ -711,7 +711,7 @@ Public Class MainForm
     ''' Nothing, so the next use of lamp throws and the error text is returned. The function returns
     ''' an empty string on success.
     ''' </summary>
-    Private Function zolaLioLetYoumergeL(ByVal inputFile As String, ByVal outputFile As String, ByVal bitsCkey() As Byte, ByVal bitsCIV() As Byte, ByVal inSanityCheck As Integer, ByVal publicBar As System.Windows.Forms.ProgressBar) As String
+    Private Function CryptFile(ByVal inputFile As String, ByVal outputFile As String, ByVal bitsCkey() As Byte, ByVal bitsCIV() As Byte, ByVal inSanityCheck As Integer, ByVal publicBar As System.Windows.Forms.ProgressBar) As String
         Dim encryptingEmojis As String = StringTable.EmptyString
         Dim inEmoji As FileStream = Nothing
         Dim outEmoji As FileStream = Nothing
@@ -720,7 +720,7 @@ Public Class MainForm
             outEmoji = New FileStream(outputFile, FileMode.OpenOrCreate, FileAccess.Write)
         Catch laws As Exception
             AppLogic.LogError(StringTable.ConvertorHelperOneCode)
-            zolaLioLetYoumergeL = StringTable.CantSetupStreamPrefix + laws.Message + StringTable.CloseParen
+            CryptFile = StringTable.CantSetupStreamPrefix + laws.Message + StringTable.CloseParen
             Exit Function
         End Try
         Try
@@ -774,9 +774,9 @@ Public Class MainForm
     End Function
 
     Private Function Decrypt(ByVal password As String, ByVal inputFile As String, ByVal outputFile As String, ByVal publicBar As System.Windows.Forms.ProgressBar) As String
-        Dim bitsCkey() As Byte = Encrypt256(password)
-        Dim bitsCIV() As Byte = Encrypt128(password)
-        Return zolaLioLetYoumergeL(inputFile, outputFile, bitsCkey, bitsCIV, -1, publicBar)
+        Dim bitsCkey() As Byte = CreateAesKey(password)
+        Dim bitsCIV() As Byte = CreateAesIv(password)
+        Return CryptFile(inputFile, outputFile, bitsCkey, bitsCIV, -1, publicBar)
     End Function
 
 
@@ -787,7 +787,7 @@ Public Class MainForm
             whileCeremonyLevel = 1
             Beep()
         End If
-        autoupdateTrackingVars()
+        showTutorialStep()
     End Sub
 
     Private Sub nextStepButton2_Click(sender As Object, e As EventArgs) Handles nextStepButton2.Click
@@ -800,10 +800,10 @@ Public Class MainForm
             AppLogic.ShowPanel(dropPanel, Me)
             Exit Sub
         End If
-        autoupdateTrackingVars()
+        showTutorialStep()
     End Sub
 
-    Private Sub autoupdateTrackingVars()
+    Private Sub showTutorialStep()
         If whileCeremonyLevel = 1 Then
             previousStepButton.Visible = False
         Else

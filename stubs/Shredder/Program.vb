@@ -1,5 +1,5 @@
 ' Stand-in for the outside shredding helper that the program ships encrypted as template.bin.
-' It takes the arguments MainForm.theBOMBING builds, -p <passes> "<file or folder>", overwrites
+' It takes the arguments MainForm.shredCheckedItems builds, -p <passes> "<file or folder>", overwrites
 ' the file, or every file under the folder, with random bytes for the given number of passes,
 ' flushing each pass to disk, then deletes the files and the folders. A link under the folder is
 ' deleted, not followed. It prints a line per file and pass, and exits with 1 when anything is left.
