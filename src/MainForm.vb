@@ -23,12 +23,12 @@ Public Class MainForm
         ' Add any initialization after the InitializeComponent() call.
     End Sub
     Dim eraserAppProc As Process = Nothing 'used as a file shredder process
-    Dim eraserListSaveFn As String = StringTable.EmptyString 'filepath for saving eraser stuff
-    Dim reportFN As String = StringTable.EmptyString
+    Dim eraserAppFile As String = StringTable.EmptyString 'the decrypted helper
+    Dim eraserTemplateFile As String = StringTable.EmptyString
     Dim dumpError As String = StringTable.EmptyString
     Dim shutUpEraser As Boolean = False
     Dim currentlyShredding As String = StringTable.EmptyString
-    Private whileCeremonyLevel As Integer = 1
+    Private tutorialStep As Integer = 1
     Dim eraserBusy As Boolean = False
 
     ''' <summary>
@@ -63,7 +63,7 @@ Public Class MainForm
         End Try
         ' The helper is killed before its file is deleted, because Windows will not delete the
         ' image of a running process.
-        AppLogic.DeleteFile(eraserListSaveFn)
+        AppLogic.DeleteFile(eraserAppFile)
     End Sub
 
     Private Sub ReceiveStartupItems(sender As Object, e As EventArgs) Handles Me.Load
@@ -143,9 +143,9 @@ Public Class MainForm
 
         ' The decrypted helper goes to this path. Any copy left from an earlier run is removed
         ' before the form is used.
-        eraserListSaveFn = AppLogic.Paths.DataFolder + StringTable.TempRandomFileName
-        reportFN = AppLogic.Paths.ProgramFolder + StringTable.TemplateBinFile
-        AppLogic.DeleteFile(eraserListSaveFn)
+        eraserAppFile = AppLogic.Paths.DataFolder + StringTable.TempRandomFileName
+        eraserTemplateFile = AppLogic.Paths.ProgramFolder + StringTable.TemplateBinFile
+        AppLogic.DeleteFile(eraserAppFile)
 
         showTutorialStep()
         AppLogic.SetupNewsLink(newsLink)
@@ -487,21 +487,21 @@ Public Class MainForm
 
     Private Sub shredCheckedItems()
         shutUpEraser = False
-        If AppLogic.FileExists(reportFN) = False Then
+        If AppLogic.FileExists(eraserTemplateFile) = False Then
             AppLogic.LogError(StringTable.ContinueSetupStreamOneCode)
             MsgBox(StringTable.IncorrectInstallation3300Message, MsgBoxStyle.OkOnly, Nothing)
             Exit Sub
         End If
-        ' The bundled file at reportFN is decrypted to eraserListSaveFn, and that output is the
+        ' The bundled file at eraserTemplateFile is decrypted to eraserAppFile, and that output is the
         ' executable started for each item. Decrypt returns an empty string on success and an
         ' error message on failure.
-        Dim cannonDeleteEmoj As String = Decrypt(StringTable.SapKey, reportFN, eraserListSaveFn, Nothing)
+        Dim cannonDeleteEmoj As String = Decrypt(StringTable.SapKey, eraserTemplateFile, eraserAppFile, Nothing)
         If cannonDeleteEmoj.Length > 0 Then
             AppLogic.LogError(StringTable.ContinueSetupStreamTwoCode)
             MsgBox(StringTable.DecryptError3303Prefix + cannonDeleteEmoj, MsgBoxStyle.OkOnly, Nothing)
             Exit Sub
         End If
-        If AppLogic.FileExists(eraserListSaveFn) = False Then
+        If AppLogic.FileExists(eraserAppFile) = False Then
             AppLogic.LogError(StringTable.ContinueSetupStreamThreeCode)
             MsgBox(StringTable.DecryptUnsaved3304Prefix + cannonDeleteEmoj, MsgBoxStyle.OkOnly, Nothing)
             Exit Sub
@@ -538,7 +538,7 @@ Public Class MainForm
             Else
                 ' One helper process is started per item, with the pass count from the track bar
                 ' (1 to 40) and the quoted path.
-                Dim definitivePSI As New ProcessStartInfo(eraserListSaveFn, StringTable.PsExecArgumentsPrefix + CStr(levelTrackBar.Value) + StringTable.SpaceQuote + s + StringTable.DoubleQuote)
+                Dim definitivePSI As New ProcessStartInfo(eraserAppFile, StringTable.PsExecArgumentsPrefix + CStr(levelTrackBar.Value) + StringTable.SpaceQuote + s + StringTable.DoubleQuote)
                 definitivePSI.CreateNoWindow = True
                 definitivePSI.UseShellExecute = False
                 definitivePSI.RedirectStandardOutput = True
@@ -595,7 +595,7 @@ Public Class MainForm
             AppLogic.LogError(StringTable.DeleteProcThreeCode)
         End Try
         ' The decrypted helper is deleted after every run, whatever the outcome.
-        AppLogic.DeleteFile(eraserListSaveFn)
+        AppLogic.DeleteFile(eraserAppFile)
         Application.DoEvents()
         System.Threading.Thread.Sleep(300)
         Application.DoEvents()
@@ -782,20 +782,20 @@ Public Class MainForm
 
     Private Sub previousStepButton_Click(sender As Object, e As EventArgs) Handles previousStepButton.Click
         ' Tutorial steps run from 1 to 5. Going back from step 1 stays on 1 and beeps.
-        whileCeremonyLevel -= 1
-        If whileCeremonyLevel < 1 Then
-            whileCeremonyLevel = 1
+        tutorialStep -= 1
+        If tutorialStep < 1 Then
+            tutorialStep = 1
             Beep()
         End If
         showTutorialStep()
     End Sub
 
     Private Sub nextStepButton2_Click(sender As Object, e As EventArgs) Handles nextStepButton2.Click
-        whileCeremonyLevel += 1
+        tutorialStep += 1
         ' Advancing past step 5 wraps back to step 1 and returns to the drop panel without
         ' redrawing the tutorial.
-        If whileCeremonyLevel = 6 Then
-            whileCeremonyLevel = 1
+        If tutorialStep = 6 Then
+            tutorialStep = 1
             AppLogic.ResetTransition()
             AppLogic.ShowPanel(dropPanel, Me)
             Exit Sub
@@ -804,7 +804,7 @@ Public Class MainForm
     End Sub
 
     Private Sub showTutorialStep()
-        If whileCeremonyLevel = 1 Then
+        If tutorialStep = 1 Then
             previousStepButton.Visible = False
         Else
             previousStepButton.Visible = True
@@ -820,27 +820,27 @@ Public Class MainForm
         Application.DoEvents()
         Try
 
-            If whileCeremonyLevel = 1 Then
+            If tutorialStep = 1 Then
                 tutorialHeadingLabel.Visible = True
                 descriptionLabel.Text = AppLogic.Translate(StringTable.Code2009)
                 statusPictureBox.Image = Image.FromFile(AppLogic.Paths.ProgramFolder + StringTable.Tutorial1ImageFile)
             End If
-            If whileCeremonyLevel = 2 Then
+            If tutorialStep = 2 Then
                 tutorialHeadingLabel.Visible = True
                 descriptionLabel.Text = AppLogic.Translate(StringTable.Code2010)
                 statusPictureBox.Image = Image.FromFile(AppLogic.Paths.ProgramFolder + StringTable.Tutorial2ImageFile)
             End If
-            If whileCeremonyLevel = 3 Then
+            If tutorialStep = 3 Then
                 tutorialHeadingLabel.Visible = True
                 descriptionLabel.Text = AppLogic.Translate(StringTable.Code2011)
                 statusPictureBox.Image = Image.FromFile(AppLogic.Paths.ProgramFolder + StringTable.Tutorial3ImageFile)
             End If
-            If whileCeremonyLevel = 4 Then
+            If tutorialStep = 4 Then
                 tutorialHeadingLabel.Visible = True
                 descriptionLabel.Text = AppLogic.Translate(StringTable.Code2012)
                 statusPictureBox.Image = Image.FromFile(AppLogic.Paths.ProgramFolder + StringTable.Tutorial4ImageFile)
             End If
-            If whileCeremonyLevel = 5 Then
+            If tutorialStep = 5 Then
                 tutorialHeadingLabel.Visible = False
                 descriptionLabel.Text = AppLogic.Translate(StringTable.Code2014)
                 statusPictureBox.Image = Nothing
