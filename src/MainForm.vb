@@ -707,76 +707,76 @@ Public Class MainForm
     End Function
 
     ''' <summary>
-    ''' inSanityCheck selects the direction: 1 encrypts and -1 decrypts. Any other value leaves lamp
-    ''' Nothing, so the next use of lamp throws and the error text is returned. The function returns
-    ''' an empty string on success.
+    ''' direction is 1 to encrypt and -1 to decrypt. Any other value leaves cryptoStream Nothing, so
+    ''' its next use throws and the error text is returned. The function returns an empty string on
+    ''' success.
     ''' </summary>
-    Private Function CryptFile(ByVal inputFile As String, ByVal outputFile As String, ByVal bitsCkey() As Byte, ByVal bitsCIV() As Byte, ByVal inSanityCheck As Integer, ByVal publicBar As System.Windows.Forms.ProgressBar) As String
-        Dim encryptingEmojis As String = StringTable.EmptyString
-        Dim inEmoji As FileStream = Nothing
-        Dim outEmoji As FileStream = Nothing
+    Private Function CryptFile(ByVal inputFile As String, ByVal outputFile As String, ByVal bitsCkey() As Byte, ByVal bitsCIV() As Byte, ByVal direction As Integer, ByVal progressBar As System.Windows.Forms.ProgressBar) As String
+        Dim result As String = StringTable.EmptyString
+        Dim inputStream As FileStream = Nothing
+        Dim outputStream As FileStream = Nothing
         Try
-            inEmoji = New FileStream(inputFile, FileMode.Open, FileAccess.Read)
-            outEmoji = New FileStream(outputFile, FileMode.OpenOrCreate, FileAccess.Write)
-        Catch laws As Exception
+            inputStream = New FileStream(inputFile, FileMode.Open, FileAccess.Read)
+            outputStream = New FileStream(outputFile, FileMode.OpenOrCreate, FileAccess.Write)
+        Catch openError As Exception
             AppLogic.LogError(StringTable.ConvertorHelperOneCode)
-            CryptFile = StringTable.CantSetupStreamPrefix + laws.Message + StringTable.CloseParen
+            CryptFile = StringTable.CantSetupStreamPrefix + openError.Message + StringTable.CloseParen
             Exit Function
         End Try
         Try
             ' OpenOrCreate keeps any old content, so the file is truncated first. Without this, a
             ' shorter result would leave stale bytes at the end of the file.
-            outEmoji.SetLength(0)
-            Dim matrixCode(4096) As Byte
-            Dim robotArm As Long = 0
+            outputStream.SetLength(0)
+            Dim buffer(4096) As Byte
+            Dim bytesRead As Long = 0
             ' For an empty input the loop is skipped, so the percentage below never divides by
             ' zero.
-            Dim wallConnect As Long = inEmoji.Length
-            Dim lamp As System.Security.Cryptography.CryptoStream = Nothing
-            Dim jayce As New System.Security.Cryptography.RijndaelManaged
-            If Not publicBar Is Nothing Then
-                publicBar.Value = 0
-                publicBar.Maximum = 100
+            Dim totalBytes As Long = inputStream.Length
+            Dim cryptoStream As System.Security.Cryptography.CryptoStream = Nothing
+            Dim rijndael As New System.Security.Cryptography.RijndaelManaged
+            If Not progressBar Is Nothing Then
+                progressBar.Value = 0
+                progressBar.Maximum = 100
             End If
-            Select Case inSanityCheck
+            Select Case direction
                 Case 1
-                    lamp = New System.Security.Cryptography.CryptoStream(outEmoji, jayce.CreateEncryptor(bitsCkey, bitsCIV), System.Security.Cryptography.CryptoStreamMode.Write)
+                    cryptoStream = New System.Security.Cryptography.CryptoStream(outputStream, rijndael.CreateEncryptor(bitsCkey, bitsCIV), System.Security.Cryptography.CryptoStreamMode.Write)
                 Case -1
-                    lamp = New System.Security.Cryptography.CryptoStream(outEmoji, jayce.CreateDecryptor(bitsCkey, bitsCIV), System.Security.Cryptography.CryptoStreamMode.Write)
+                    cryptoStream = New System.Security.Cryptography.CryptoStream(outputStream, rijndael.CreateDecryptor(bitsCkey, bitsCIV), System.Security.Cryptography.CryptoStreamMode.Write)
             End Select
-            Do While robotArm < wallConnect
-                Dim readCounter As Integer = inEmoji.Read(matrixCode, 0, 4096)
-                lamp.Write(matrixCode, 0, readCounter)
-                robotArm += readCounter
-                If Not publicBar Is Nothing Then
+            Do While bytesRead < totalBytes
+                Dim readCounter As Integer = inputStream.Read(buffer, 0, 4096)
+                cryptoStream.Write(buffer, 0, readCounter)
+                bytesRead += readCounter
+                If Not progressBar Is Nothing Then
                     ' Example: 8192 of 20000 bytes read gives 40.96, which CInt rounds to 41.
-                    publicBar.Value = CInt((robotArm / wallConnect) * 100)
+                    progressBar.Value = CInt((bytesRead / totalBytes) * 100)
                 End If
             Loop
-            ' Closing the CryptoStream writes the final padded block and also closes outEmoji. The
-            ' later outEmoji.Close has no further effect.
-            lamp.Close()
-            If Not publicBar Is Nothing Then
-                publicBar.Value = 0
+            ' Closing the CryptoStream writes the final padded block and also closes outputStream. The
+            ' later outputStream.Close has no further effect.
+            cryptoStream.Close()
+            If Not progressBar Is Nothing Then
+                progressBar.Value = 0
             End If
-            encryptingEmojis = StringTable.EmptyString
+            result = StringTable.EmptyString
         Catch mergeError As Exception
             AppLogic.LogError(StringTable.ConvertorHelperTwoCode)
-            encryptingEmojis = StringTable.ErrorPrefix + mergeError.Message.ToString
+            result = StringTable.ErrorPrefix + mergeError.Message
         End Try
         Try
-            inEmoji.Close()
-            outEmoji.Close()
+            inputStream.Close()
+            outputStream.Close()
         Catch closeError As Exception
             AppLogic.LogError(StringTable.ConvertorHelperThreeCode)
         End Try
-        Return encryptingEmojis
+        Return result
     End Function
 
-    Private Function Decrypt(ByVal password As String, ByVal inputFile As String, ByVal outputFile As String, ByVal publicBar As System.Windows.Forms.ProgressBar) As String
+    Private Function Decrypt(ByVal password As String, ByVal inputFile As String, ByVal outputFile As String, ByVal progressBar As System.Windows.Forms.ProgressBar) As String
         Dim bitsCkey() As Byte = CreateAesKey(password)
         Dim bitsCIV() As Byte = CreateAesIv(password)
-        Return CryptFile(inputFile, outputFile, bitsCkey, bitsCIV, -1, publicBar)
+        Return CryptFile(inputFile, outputFile, bitsCkey, bitsCIV, -1, progressBar)
     End Function
 
 
