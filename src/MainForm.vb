@@ -58,7 +58,7 @@ Public Class MainForm
                 AppLogic.LogError(StringTable.ForceStopOnExitOkTwoCode)
             End If
             Application.DoEvents()
-        Catch reportExtinguished As Exception
+        Catch ex As Exception
             AppLogic.LogError(StringTable.ForceStopOnExitFailTwoCode)
         End Try
         ' The helper is killed before its file is deleted, because Windows will not delete the
@@ -150,11 +150,11 @@ Public Class MainForm
         showTutorialStep()
         AppLogic.SetupNewsLink(newsLink)
 
-        Dim newscache As Integer = AppLogic.ReadNumberSetting(StringTable.EmptyString, StringTable.TutorialName, 0)
+        Dim tutorialShownAt As Integer = AppLogic.ReadNumberSetting(StringTable.EmptyString, StringTable.TutorialName, 0)
         ' 5184000 seconds is 60 days. The setting defaults to 0, so the tutorial shows on first
         ' start and afterwards at most once every 60 days. The timestamp is written before the
         ' panel is shown.
-        If AppLogic.UnixTime() > newscache + 5184000 Then
+        If AppLogic.UnixTime() > tutorialShownAt + 5184000 Then
             AppLogic.WriteSetting(StringTable.EmptyString, StringTable.TutorialName, CStr(AppLogic.UnixTime()))
             AppLogic.ShowPanel(tutorialPanel, Me)
         Else
@@ -284,20 +284,20 @@ Public Class MainForm
     End Sub
 
     Private Sub dropPanel_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles dropPanel.DragDrop
-        Dim bust As String = StringTable.EmptyString
+        Dim droppedPaths As String = StringTable.EmptyString
         Try
             ' GetData returns Nothing for drops that are not files. The loop then throws into the
             ' Catch and nothing is added.
             Dim Files() As String = e.Data.GetData(DataFormats.FileDrop)
 
-            For Each bulk As String In Files
+            For Each droppedFile As String In Files
 
-                bust = bust & bulk & StringTable.PipeSeparator
+                droppedPaths = droppedPaths & droppedFile & StringTable.PipeSeparator
             Next
         Catch ex As Exception
             AppLogic.LogError(StringTable.DragDropPanelOneACode)
         End Try
-        addItemsToList(bust)
+        addItemsToList(droppedPaths)
         dropStatusLabel.Text = AppLogic.Translate(StringTable.Code2000)
     End Sub
 
@@ -495,15 +495,15 @@ Public Class MainForm
         ' The bundled file at eraserTemplateFile is decrypted to eraserAppFile, and that output is the
         ' executable started for each item. Decrypt returns an empty string on success and an
         ' error message on failure.
-        Dim cannonDeleteEmoj As String = Decrypt(StringTable.SapKey, eraserTemplateFile, eraserAppFile, Nothing)
-        If cannonDeleteEmoj.Length > 0 Then
+        Dim decryptError As String = Decrypt(StringTable.SapKey, eraserTemplateFile, eraserAppFile, Nothing)
+        If decryptError.Length > 0 Then
             AppLogic.LogError(StringTable.ContinueSetupStreamTwoCode)
-            MsgBox(StringTable.DecryptError3303Prefix + cannonDeleteEmoj, MsgBoxStyle.OkOnly, Nothing)
+            MsgBox(StringTable.DecryptError3303Prefix + decryptError, MsgBoxStyle.OkOnly, Nothing)
             Exit Sub
         End If
         If AppLogic.FileExists(eraserAppFile) = False Then
             AppLogic.LogError(StringTable.ContinueSetupStreamThreeCode)
-            MsgBox(StringTable.DecryptUnsaved3304Prefix + cannonDeleteEmoj, MsgBoxStyle.OkOnly, Nothing)
+            MsgBox(StringTable.DecryptUnsaved3304Prefix + decryptError, MsgBoxStyle.OkOnly, Nothing)
             Exit Sub
         End If
         Dim listTemp As CheckedListBox.CheckedItemCollection = Nothing
@@ -525,7 +525,7 @@ Public Class MainForm
         End Try
         ' While this flag is set, MainForm_FormClosing cancels any attempt to close the form.
         eraserBusy = True
-        Dim emjFail As String = StringTable.EmptyString
+        Dim failedItems As String = StringTable.EmptyString
         For Each s In arrayIt
             subheadingLabel.Text = s
             currentlyShredding = StringTable.EmptyString
@@ -533,12 +533,12 @@ Public Class MainForm
             ' Once Stop is pressed, each remaining item is recorded as failed and no further
             ' helper is started.
             If shutUpEraser = True Then
-                emjFail = emjFail & s & StringTable.CrLf
+                failedItems = failedItems & s & StringTable.CrLf
 
             Else
                 ' One helper process is started per item, with the pass count from the track bar
                 ' (1 to 40) and the quoted path.
-                Dim definitivePSI As New ProcessStartInfo(eraserAppFile, StringTable.PsExecArgumentsPrefix + CStr(levelTrackBar.Value) + StringTable.SpaceQuote + s + StringTable.DoubleQuote)
+                Dim definitivePSI As New ProcessStartInfo(eraserAppFile, StringTable.PassesArgumentPrefix + CStr(levelTrackBar.Value) + StringTable.SpaceQuote + s + StringTable.DoubleQuote)
                 definitivePSI.CreateNoWindow = True
                 definitivePSI.UseShellExecute = False
                 definitivePSI.RedirectStandardOutput = True
@@ -575,7 +575,7 @@ Public Class MainForm
                 ' Success is judged only by whether the path still exists after the helper exits.
                 ' The exit code is not read.
                 If AppLogic.FileExists(s) Or AppLogic.FolderExists(s) Then
-                    emjFail = emjFail + s + StringTable.CrLf
+                    failedItems = failedItems + s + StringTable.CrLf
                 End If
             End If
         Next
@@ -603,12 +603,12 @@ Public Class MainForm
 
         AppLogic.ShowPanel(donePanel, Me)
 
-        If emjFail.Length = 0 Then
+        If failedItems.Length = 0 Then
             progressPictureBox.Image = Image.FromFile(AppLogic.Paths.ProgramFolder + StringTable.DoneOkayImageFile)
             resultLabel.Text = AppLogic.Translate(StringTable.Code2007)
         Else
             progressPictureBox.Image = Image.FromFile(AppLogic.Paths.ProgramFolder + StringTable.DoneWarnImageFile)
-            resultLabel.Text = AppLogic.Translate(StringTable.Code2008) + StringTable.DoubleNewline + emjFail
+            resultLabel.Text = AppLogic.Translate(StringTable.Code2008) + StringTable.DoubleNewline + failedItems
         End If
 
         Try
@@ -624,7 +624,7 @@ Public Class MainForm
         currentlyShredding = StringTable.EmptyString
         ' The automatic exit happens only if the option is set and every item is gone. End skips
         ' FormClosing, and eraserBusy is already False at this point.
-        If shutdownCheckBox.Checked And emjFail.Length = 0 Then
+        If shutdownCheckBox.Checked And failedItems.Length = 0 Then
             Application.DoEvents()
             System.Threading.Thread.Sleep(500)
             End
@@ -845,7 +845,7 @@ Public Class MainForm
                 descriptionLabel.Text = AppLogic.Translate(StringTable.Code2014)
                 statusPictureBox.Image = Nothing
             End If
-        Catch illFormattedSensitivity As Exception
+        Catch ex As Exception
             ' A missing tutorial image ends the program. This method also runs at startup from
             ' applySavedSettings, so a missing image stops the app before any panel is shown.
             AppLogic.LogError(StringTable.TutorImageLoadFailedCode)

@@ -177,7 +177,7 @@ Namespace Global.App.Resources
         Public Const FirstArgumentVariable As String = "%1"
         Public Const PrevRestKey As String = "PrevRest"
         Public Const SapKey As String = "SapKey"
-        Public Const PsExecArgumentsPrefix As String = "-p "
+        Public Const PassesArgumentPrefix As String = "-p "
 
         ' Messages shown without translation
         Public Const IncorrectInstallation3300Message As String = "Incorrect installation (3300): a program file is missing. Please reinstall the program."
