@@ -481,6 +481,7 @@ Public Class MainForm
     End Sub
 
     Private Sub tutorialLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles tutorialLink.LinkClicked
+        showTutorialStep()
         AppLogic.ResetTransition()
         AppLogic.ShowPanel(tutorialPanel, Me)
     End Sub

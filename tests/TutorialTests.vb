@@ -30,6 +30,8 @@ Public Class TutorialTests
         ClickLink(form.tutorialLink)
         Assert.True(form.tutorialPanel.Visible)
         Assert.False(form.settingsPanel.Visible)
+        Assert.Equal(AppLogic.Translate(StringTable.Code2009), form.descriptionLabel.Text)
+        Assert.False(form.previousStepButton.Visible)
     End Sub
 
 End Class
